@@ -114,6 +114,8 @@ Public Class MusicPlayer
 
     Private Sub MusicPlayer_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
+            AddHandler Player.PlayStateChange, AddressOf Player_PlayStateChange
+            AddHandler Player.MediaError, AddressOf Player_MediaError
             GetMusicFiles()
         Catch ex As Exception
             MsgBox("Error:" & ex.Message, MsgBoxStyle.Critical)

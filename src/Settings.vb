@@ -204,7 +204,7 @@ Public Class Settings
     ''' </summary>
     Private Sub UpdateManager_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles UpdateManager.DoWork
         Try
-            Dim request As HttpWebRequest = HttpWebRequest.Create("https://www.vendor.example/downloads/version.txt")
+            Dim request As HttpWebRequest = HttpWebRequest.Create(My.Settings.UpdateServer & "version.txt")
             Dim response As HttpWebResponse = request.GetResponse()
             Dim reader As StreamReader = New StreamReader(response.GetResponseStream)
             Dim Version As String = reader.ReadToEnd()
@@ -213,7 +213,7 @@ Public Class Settings
             Else
                 SettingsSynth.SpeakAsync("You don't have the latest version.")
                 If MsgBox("Would you like to download the latest version?", MsgBoxStyle.YesNo, "Agnitio - New version available") = MsgBoxResult.Yes Then
-                    Process.Start("https://www.vendor.example/downloads/Agnitio.zip")
+                    Process.Start(My.Settings.UpdateServer & "Agnitio.zip")
                 End If
             End If
         Catch ex As Exception
