@@ -1,0 +1,25 @@
+Imports Agnitio.My
+
+Public Class NewsHeadlinesTests
+    <Fact>
+    Sub ReadHeadlinesSpeaksEverySourceUntilStopReading()
+        Window.Run(
+            Sub(heard, spoken)
+                MyProject.Forms.Form1.Show()
+                MyProject.Forms.Form1.btnNews.PerformClick()
+                heard.Say("Read Headlines")
+                Assert.True(PumpUntil(Function() Lines(spoken).Length = 7))
+                Assert.Equal({"Female: Source: BBC News, First Headline, Retrieving....",
+                              "Female: Source: CNN News, Second Headline, Retrieving....",
+                              "Female: Source: Sky News, Third Headline, Retrieving....",
+                              "Female: Source: NBC News, Fourth Headline, Retrieving....",
+                              "Female: Source: Reuters, Fifth Headline, Retrieving....",
+                              "Female: Source: The Guardian, Sixth Headline, Retrieving....",
+                              "Female: There are no more headlines."}, Lines(spoken))
+                heard.Say("Stop Reading")
+                heard.Say("Read Headlines")
+                Pump(0.5)
+                Assert.Equal(7, Lines(spoken).Length)
+            End Sub)
+    End Sub
+End Class
