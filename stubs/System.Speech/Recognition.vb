@@ -2,7 +2,6 @@
 ' The microphone is the program's standard input: each line read is one phrase heard, and it
 ' reaches every engine that is listening.
 Imports System.Collections.Generic
-Imports System.IO
 Imports System.Speech.Recognition.SrgsGrammar
 Imports System.Threading
 
@@ -44,8 +43,15 @@ Namespace System.Speech.Recognition
         Private ReadOnly Grammars As New List(Of Grammar)
         Private Context As SynchronizationContext
 
+        <Runtime.InteropServices.DllImport("libc")>
+        Private Shared Function readlink(path As String, buffer As Byte(), size As IntPtr) As IntPtr
+        End Function
+
+        ''' <summary>Standard input that is closed, or /dev/null, is no microphone.</summary>
         Public Sub SetInputToDefaultAudioDevice()
-            If Console.OpenStandardInput() Is Stream.Null Then Throw New InvalidOperationException("No audio input device is available.")
+            Dim target(255) As Byte
+            Dim length = readlink("/proc/self/fd/0", target, New IntPtr(target.Length)).ToInt32()
+            If length < 0 OrElse Text.Encoding.UTF8.GetString(target, 0, length) = "/dev/null" Then Throw New InvalidOperationException("No audio input device is available.")
         End Sub
 
         Public Sub LoadGrammar(grammar As Grammar)
