@@ -39,6 +39,12 @@ Public Class MusicPlayerTests
         control.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {e})
     End Sub
 
+    Private Shared Sub Play(music As MusicPlayer)
+        ' Opening leaves Play disabled, as GetMusicFiles sets the buttons; Pause enables it.
+        music.btnPause.PerformClick()
+        music.btnPlay.PerformClick()
+    End Sub
+
     <Fact>
     Sub OpeningListsEveryTrackAndLoadsTheFirstWithoutPlaying()
         MyMusic(("First", 2), ("Albums\Second", 2))
@@ -70,8 +76,7 @@ Public Class MusicPlayerTests
         Window.Run(
             Sub(heard, spoken)
                 Dim music = OpenPlayer()
-                music.btnPause.PerformClick()
-                music.btnPlay.PerformClick()
+                Play(music)
                 Assert.Equal(WMPPlayState.wmppsPlaying, Player(music).playState)
                 Assert.Equal({False, True, True}, {music.btnPlay.Enabled, music.btnPause.Enabled, music.btnStop.Enabled})
                 Pump(1)
@@ -114,8 +119,7 @@ Public Class MusicPlayerTests
                 music.trckVolume.Value = 30
                 Raise(music.trckVolume, "OnScroll", EventArgs.Empty)
                 Assert.Equal(30, Player(music).settings.volume)
-                music.btnPause.PerformClick()
-                music.btnPlay.PerformClick()
+                Play(music)
                 Assert.True(PumpUntil(Function() music.trckDuration.Maximum = 3))
                 music.trckDuration.Value = 2
                 Raise(music.trckDuration, "OnScroll", EventArgs.Empty)
@@ -130,8 +134,7 @@ Public Class MusicPlayerTests
         Window.Run(
             Sub(heard, spoken)
                 Dim music = OpenPlayer()
-                music.btnPause.PerformClick()
-                music.btnPlay.PerformClick()
+                Play(music)
                 Assert.True(PumpUntil(Function() music.txtProgress.Text = "Song Progress: 00:01 - 00:02"))
                 Assert.True(PumpUntil(Function() music.txtSongName.Text = "Currently playing: " & Rows(music)(1)))
                 Assert.Equal(WMPPlayState.wmppsPlaying, Player(music).playState)
@@ -173,8 +176,7 @@ Public Class MusicPlayerTests
         Window.Run(
             Sub(heard, spoken)
                 Dim music = OpenPlayer()
-                music.btnPause.PerformClick()
-                music.btnPlay.PerformClick()
+                Play(music)
                 music.Close()
                 Assert.Equal(WMPPlayState.wmppsStopped, Player(music).playState)
             End Sub)
