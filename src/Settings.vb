@@ -208,6 +208,7 @@ Public Class Settings
             Dim response As HttpWebResponse = request.GetResponse()
             Dim reader As StreamReader = New StreamReader(response.GetResponseStream)
             Dim Version As String = reader.ReadToEnd()
+            response.Close()
             If Version.Contains(Application.ProductVersion) Then
                 SettingsSynth.SpeakAsync("You have the latest version.")
             Else

@@ -104,7 +104,22 @@ Public Class SettingsTests
             End Sub)
     End Sub
 
-    ''' <summary>Serves version.txt on this machine, once, and points the update setting at it.</summary>
+    <Fact>
+    Sub EveryCheckForUpdatesInARowIsAnswered()
+        Window.Run(
+            Sub(heard, spoken)
+                Dim settings = OpenSettings()
+                Using server = Serve(GetType(Settings).Assembly.GetCustomAttribute(Of AssemblyInformationalVersionAttribute)().InformationalVersion)
+                    For check = 1 To 3
+                        settings.btnUpdate.PerformClick()
+                        Assert.True(PumpUntil(Function() Not settings.UpdateManager.IsBusy))
+                    Next
+                End Using
+                Assert.Equal(Enumerable.Repeat("Female: You have the latest version.", 3), Lines(spoken))
+            End Sub)
+    End Sub
+
+    ''' <summary>Serves version.txt on this machine, to every request with its length as a file server does, and points the update setting at it.</summary>
     Private Shared Function Serve(version As String) As HttpListener
         Dim probe As New TcpListener(IPAddress.Loopback, 0)
         probe.Start()
@@ -114,13 +129,18 @@ Public Class SettingsTests
         server.Prefixes.Add(address)
         server.Start()
         MySettings.Default("UpdateServer") = address
-        server.BeginGetContext(Sub(result)
-                                   Dim context = server.EndGetContext(result)
-                                   Assert.Equal("/version.txt", context.Request.Url.AbsolutePath)
-                                   Dim body = Text.Encoding.UTF8.GetBytes(version)
-                                   context.Response.OutputStream.Write(body, 0, body.Length)
-                                   context.Response.Close()
-                               End Sub, Nothing)
+        Dim answer As AsyncCallback = Nothing
+        answer = Sub(result)
+                     If Not server.IsListening Then Return
+                     Dim context = server.EndGetContext(result)
+                     server.BeginGetContext(answer, Nothing)
+                     Assert.Equal("/version.txt", context.Request.Url.AbsolutePath)
+                     Dim body = Text.Encoding.UTF8.GetBytes(version)
+                     context.Response.ContentLength64 = body.Length
+                     context.Response.OutputStream.Write(body, 0, body.Length)
+                     context.Response.Close()
+                 End Sub
+        server.BeginGetContext(answer, Nothing)
         Return server
     End Function
 
