@@ -84,9 +84,9 @@ Public Class MusicPlayer
     Sub GetMusicFiles() 'Gets all the mp3 files from the music directory of user
         Try
             TrackCol.Width = ListView1.Width - 20
-            btnStop.Enabled = True
-            btnPause.Enabled = True
-            btnPlay.Enabled = False
+            btnStop.Enabled = False
+            btnPause.Enabled = False
+            btnPlay.Enabled = True
             MusicFiles = FileIO.FileSystem.GetFiles(My.Computer.FileSystem.SpecialDirectories.MyMusic, FileIO.SearchOption.SearchAllSubDirectories, "*.mp3") ' Searches the music directory
             For Each Item In MusicFiles
 
@@ -190,7 +190,7 @@ Public Class MusicPlayer
                 Try
                     ' Based on the trackbar, not the player; the trackbar catches up on the next
                     ' timer tick.
-                    Player.settings.volume = trckVolume.Value - 10
+                    Player.settings.volume = Math.Max(trckVolume.Minimum, trckVolume.Value - 10)
                 Catch ex As Exception
                 End Try
 
@@ -311,6 +311,7 @@ Public Class MusicPlayer
 
     Private Sub MusicPlayer_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         Player.controls.stop()
+        Reco.Dispose()
     End Sub
 
 #End Region

@@ -116,9 +116,9 @@ Public Class NewsHeadlines
 
             Case "Stop Reading"
                 Try
-                    ' Disposing ends any queued speech. This same object serves every later speak
+                    ' Cancelling ends any queued speech; this same object serves every later speak
                     ' request.
-                    HeadlinesSynth.Dispose()
+                    HeadlinesSynth.SpeakAsyncCancelAll()
                 Catch ex As Exception
                 End Try
 
@@ -127,53 +127,57 @@ Public Class NewsHeadlines
     End Sub
 
     ''' <summary>
-    ''' The headline comes from the document the browser holds when a navigation starts, found by
-    ''' the tag and class name the site uses.
+    ''' The headline comes from the document the browser holds once its page has loaded, found by
+    ''' the tag and class name the site uses; a page without it leaves the label empty.
     ''' </summary>
-    Private Sub Web1_Navigating(ByVal sender As Object, ByVal e As WebBrowserNavigatingEventArgs) Handles Web1.Navigating
+    Private Sub Web1_DocumentCompleted(ByVal sender As Object, ByVal e As WebBrowserDocumentCompletedEventArgs) Handles Web1.DocumentCompleted
         Label2.Text = (From el As HtmlElement In Web1.Document.GetElementsByTagName("span")
                        Where el.GetAttribute("className") = "cd__headline-text"
-                       ).FirstOrDefault().InnerText
+                       ).FirstOrDefault()?.InnerText
         ' Stopping and then disallowing navigation keeps the page in place after the headline is
         ' taken.
         Web1.Stop()
         Web1.AllowNavigation = False
     End Sub
-    Private Sub Web2_Navigating(ByVal sender As Object, ByVal e As WebBrowserNavigatingEventArgs) Handles Web2.Navigating
+    Private Sub Web2_DocumentCompleted(ByVal sender As Object, ByVal e As WebBrowserDocumentCompletedEventArgs) Handles Web2.DocumentCompleted
         Label3.Text = (From el As HtmlElement In Web2.Document.GetElementsByTagName("a")
                        Where el.GetAttribute("className") = "sdc-news-story-grid__link"
-                       ).FirstOrDefault().InnerText
+                       ).FirstOrDefault()?.InnerText
         Web2.Stop()
         Web2.AllowNavigation = False
     End Sub
-    Private Sub Web3_Navigating(ByVal sender As Object, ByVal e As WebBrowserNavigatingEventArgs) Handles Web3.Navigating
+    Private Sub Web3_DocumentCompleted(ByVal sender As Object, ByVal e As WebBrowserDocumentCompletedEventArgs) Handles Web3.DocumentCompleted
         Label4.Text = (From el As HtmlElement In Web3.Document.GetElementsByTagName("h3")
                        Where el.GetAttribute("className") = "item-heading item-heading_xlg item-heading_lead"
-                       ).FirstOrDefault().InnerText
+                       ).FirstOrDefault()?.InnerText
         Web3.Stop()
         Web3.AllowNavigation = False
     End Sub
-    Private Sub Web4_Navigating(ByVal sender As Object, ByVal e As WebBrowserNavigatingEventArgs) Handles Web4.Navigating
+    Private Sub Web4_DocumentCompleted(ByVal sender As Object, ByVal e As WebBrowserDocumentCompletedEventArgs) Handles Web4.DocumentCompleted
         Label5.Text = (From el As HtmlElement In Web4.Document.GetElementsByTagName("h3")
                        Where el.GetAttribute("className") = "story-title"
-                       ).FirstOrDefault().InnerText
+                       ).FirstOrDefault()?.InnerText
         Web4.Stop()
         Web4.AllowNavigation = False
     End Sub
-    Private Sub Web5_Navigating(ByVal sender As Object, ByVal e As WebBrowserNavigatingEventArgs) Handles Web5.Navigating
+    Private Sub Web5_DocumentCompleted(ByVal sender As Object, ByVal e As WebBrowserDocumentCompletedEventArgs) Handles Web5.DocumentCompleted
         Label6.Text = (From el As HtmlElement In Web5.Document.GetElementsByTagName("a")
                        Where el.GetAttribute("className") = "u-faux-block-link__overlay js-headline-text"
-                       ).FirstOrDefault().InnerText
+                       ).FirstOrDefault()?.InnerText
         Web5.Stop()
         Web5.AllowNavigation = False
     End Sub
 
-    Private Sub Web6_Navigating(ByVal sender As Object, ByVal e As WebBrowserNavigatingEventArgs) Handles Web6.Navigating
+    Private Sub Web6_DocumentCompleted(ByVal sender As Object, ByVal e As WebBrowserDocumentCompletedEventArgs) Handles Web6.DocumentCompleted
         Label1.Text = (From el As HtmlElement In Web6.Document.GetElementsByTagName("span")
                        Where el.GetAttribute("className") = "title-link__title-text"
-                       ).FirstOrDefault().InnerText
+                       ).FirstOrDefault()?.InnerText
         Web6.Stop()
         Web6.AllowNavigation = False
+    End Sub
+
+    Private Sub NewsHeadlines_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        Reco.Dispose()
     End Sub
 
 End Class

@@ -6,7 +6,7 @@ Imports System.Security.Cryptography
 Imports System.Speech.Synthesis
 ''' <summary>
 ''' Each option is saved the moment its check box changes, including changes made from code. Any
-''' exception in a handler is swallowed, so a failure leaves no trace.
+''' exception in a handler is swallowed; Run at startup then returns its box to the saved value.
 ''' </summary>
 Public Class Settings
     ''' <summary>
@@ -19,19 +19,22 @@ Public Class Settings
         Try
             If ckbStartup.Checked Then
                 ' The registry write comes before the save, so if opening or writing the
-                ' machine-wide Run key fails, WinStart keeps its old value.
-                My.Computer.Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True).SetValue(Application.ProductName, Application.ExecutablePath)
+                ' machine-wide Run key fails, WinStart keeps its old value and the box returns to it.
+                Using RunKey = My.Computer.Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True)
+                    RunKey.SetValue(Application.ProductName, Application.ExecutablePath)
+                End Using
                 My.Settings.WinStart = ckbStartup.Checked
                 My.Settings.Save()
             ElseIf Not ckbStartup.Checked Then
-                ' DeleteValue throws when no entry exists under ProductName; WinStart is then left
-                ' unsaved.
-                My.Computer.Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True).DeleteValue(Application.ProductName)
+                ' With no entry under ProductName there is nothing to delete, and WinStart is saved.
+                Using RunKey = My.Computer.Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True)
+                    RunKey.DeleteValue(Application.ProductName, False)
+                End Using
                 My.Settings.WinStart = ckbStartup.Checked
                 My.Settings.Save()
             End If
         Catch ex As Exception
-
+            ckbStartup.Checked = My.Settings.WinStart
         End Try
     End Sub
 
@@ -193,9 +196,8 @@ Public Class Settings
     End Sub
 
     Private Sub BtnUpdate_Click(sender As Object, e As EventArgs) Handles btnUpdate.Click
-        ' RunWorkerAsync needs an idle worker; a second click while a check is still running
-        ' raises InvalidOperationException.
-        UpdateManager.RunWorkerAsync()
+        ' RunWorkerAsync needs an idle worker, so a click while a check is still running does nothing.
+        If Not UpdateManager.IsBusy Then UpdateManager.RunWorkerAsync()
     End Sub
 
     ''' <summary>
@@ -209,7 +211,7 @@ Public Class Settings
             Dim reader As StreamReader = New StreamReader(response.GetResponseStream)
             Dim Version As String = reader.ReadToEnd()
             response.Close()
-            If Version.Contains(Application.ProductVersion) Then
+            If Version.Trim() = Application.ProductVersion Then
                 SettingsSynth.SpeakAsync("You have the latest version.")
             Else
                 SettingsSynth.SpeakAsync("You don't have the latest version.")

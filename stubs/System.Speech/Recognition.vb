@@ -37,11 +37,14 @@ Namespace System.Speech.Recognition
     End Class
 
     Public Class SpeechRecognitionEngine
+        Implements IDisposable
+
         Public Event SpeechRecognized As EventHandler(Of RecognitionEventArgs)
         Public Event RecognizeCompleted As EventHandler(Of RecognizeCompletedEventArgs)
 
         Private ReadOnly Grammars As New List(Of Grammar)
         Private Context As SynchronizationContext
+        Private Disposed As Boolean
 
         <Runtime.InteropServices.DllImport("libc")>
         Private Shared Function readlink(path As String, buffer As Byte(), size As IntPtr) As IntPtr
@@ -64,11 +67,17 @@ Namespace System.Speech.Recognition
             Microphone.Listen(Me)
         End Sub
 
+        ''' <summary>Stops listening for good: a disposed engine raises no more events.</summary>
+        Public Sub Dispose() Implements IDisposable.Dispose
+            Disposed = True
+            Microphone.Forget(Me)
+        End Sub
+
         ''' <summary>Runs on the engine's context: the phrase, if the grammar holds it, then the end.</summary>
         Friend Sub Hear(phrase As String)
             Dim wording = GrammarWording(phrase.Trim())
-            If wording IsNot Nothing Then RaiseEvent SpeechRecognized(Me, New RecognitionEventArgs(New RecognitionResult(wording)))
-            RaiseEvent RecognizeCompleted(Me, New RecognizeCompletedEventArgs())
+            If wording IsNot Nothing AndAlso Not Disposed Then RaiseEvent SpeechRecognized(Me, New RecognitionEventArgs(New RecognitionResult(wording)))
+            If Not Disposed Then RaiseEvent RecognizeCompleted(Me, New RecognizeCompletedEventArgs())
         End Sub
 
         Private Function GrammarWording(phrase As String) As String
@@ -109,6 +118,12 @@ Namespace System.Speech.Recognition
                     Reader = New Thread(AddressOf ReadPhrases) With {.IsBackground = True, .Name = "Microphone"}
                     Reader.Start()
                 End If
+            End SyncLock
+        End Sub
+
+        Sub Forget(engine As SpeechRecognitionEngine)
+            SyncLock Listening
+                Listening.Remove(engine)
             End SyncLock
         End Sub
 

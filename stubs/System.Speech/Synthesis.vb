@@ -7,23 +7,19 @@ Namespace System.Speech.Synthesis
     End Enum
 
     Public Class SpeechSynthesizer
-        Implements IDisposable
-
         ' The voice that Windows speaks with until another is chosen.
         Private Voice As VoiceGender = VoiceGender.Female
-        Private Disposed As Boolean
 
         Public Sub SelectVoiceByHints(gender As VoiceGender)
             Voice = gender
         End Sub
 
         Public Sub SpeakAsync(textToSpeak As String)
-            If Disposed Then Throw New ObjectDisposedException(NameOf(SpeechSynthesizer))
             Console.Out.WriteLine("{0}: {1}", Voice, textToSpeak)
         End Sub
 
-        Public Sub Dispose() Implements IDisposable.Dispose
-            Disposed = True
+        ''' <summary>Speech here is printed at once, so none is ever left queued to cancel.</summary>
+        Public Sub SpeakAsyncCancelAll()
         End Sub
     End Class
 End Namespace

@@ -40,8 +40,6 @@ Public Class MusicPlayerTests
     End Sub
 
     Private Shared Sub Play(music As MusicPlayer)
-        ' Opening leaves Play disabled, as GetMusicFiles sets the buttons; Pause enables it.
-        music.btnPause.PerformClick()
         music.btnPlay.PerformClick()
     End Sub
 
@@ -178,6 +176,9 @@ Public Class MusicPlayerTests
                 Dim music = OpenPlayer()
                 Play(music)
                 music.Close()
+                Assert.Equal(WMPPlayState.wmppsStopped, Player(music).playState)
+                heard.Say("Play")
+                Pump(0.5)
                 Assert.Equal(WMPPlayState.wmppsStopped, Player(music).playState)
             End Sub)
     End Sub

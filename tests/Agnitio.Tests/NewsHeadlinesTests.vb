@@ -2,7 +2,7 @@ Imports Agnitio.My
 
 Public Class NewsHeadlinesTests
     <Fact>
-    Sub ReadHeadlinesSpeaksEverySourceUntilStopReading()
+    Sub ReadHeadlinesSpeaksEverySourceAgainAfterStopReadingUntilClosed()
         Window.Run(
             Sub(heard, spoken)
                 MyProject.Forms.Form1.Show()
@@ -18,8 +18,12 @@ Public Class NewsHeadlinesTests
                               "Female: There are no more headlines."}, Lines(spoken))
                 heard.Say("Stop Reading")
                 heard.Say("Read Headlines")
+                Assert.True(PumpUntil(Function() Lines(spoken).Length = 14))
+                Assert.Equal(Lines(spoken).Take(7), Lines(spoken).Skip(7))
+                MyProject.Forms.NewsHeadlines.Close()
+                heard.Say("Read Headlines")
                 Pump(0.5)
-                Assert.Equal(7, Lines(spoken).Length)
+                Assert.Equal(14, Lines(spoken).Length)
             End Sub)
     End Sub
 End Class

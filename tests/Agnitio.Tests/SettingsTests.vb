@@ -32,6 +32,18 @@ Public Class SettingsTests
                 settings.ckbStartup.Checked = False
                 Assert.False(Saved().WinStart)
                 Assert.Null(RunKey().GetValue("Agnitio"))
+                settings.ckbStartup.Checked = True
+                Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True).DeleteValue("Agnitio")
+                settings.ckbStartup.Checked = False
+                Assert.False(Saved().WinStart)
+                Registry.LocalMachine.DeleteSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run")
+                Try
+                    settings.ckbStartup.Checked = True
+                    Assert.False(settings.ckbStartup.Checked)
+                    Assert.False(Saved().WinStart)
+                Finally
+                    Registry.LocalMachine.CreateSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run")
+                End Try
                 For Each box In {(settings.ckbTray, "SystemTray"), (settings.ckbTraining, "TrainingMode"), (settings.ckbUsage, "UsageReports"), (settings.ckbCrash, "CrashReports")}
                     box.Item1.Checked = Not box.Item1.Checked
                     Assert.Equal(box.Item1.Checked, Saved()(box.Item2))
@@ -86,7 +98,8 @@ Public Class SettingsTests
                 Dim settings = OpenSettings()
                 Using server = Serve(GetType(Settings).Assembly.GetCustomAttribute(Of AssemblyInformationalVersionAttribute)().InformationalVersion)
                     settings.btnUpdate.PerformClick()
-                    Assert.True(PumpUntil(Function() Lines(spoken).Length > 0))
+                    settings.btnUpdate.PerformClick()
+                    Assert.True(PumpUntil(Function() Lines(spoken).Length > 0 AndAlso Not settings.UpdateManager.IsBusy))
                 End Using
                 Assert.Equal({"Female: You have the latest version."}, Lines(spoken))
                 Using server = Serve("99.0.0.0")
