@@ -17,8 +17,10 @@ Public Class SettingsTests
         Return MySettings.Default
     End Function
 
+    Private Const RunPath = "SOFTWARE\Microsoft\Windows\CurrentVersion\Run"
+
     Private Shared Function RunKey() As RegistryKey
-        Return Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run")
+        Return Registry.LocalMachine.OpenSubKey(RunPath)
     End Function
 
     <Fact>
@@ -33,16 +35,16 @@ Public Class SettingsTests
                 Assert.False(Saved().WinStart)
                 Assert.Null(RunKey().GetValue("Agnitio"))
                 settings.ckbStartup.Checked = True
-                Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True).DeleteValue("Agnitio")
+                Registry.LocalMachine.OpenSubKey(RunPath, True).DeleteValue("Agnitio")
                 settings.ckbStartup.Checked = False
                 Assert.False(Saved().WinStart)
-                Registry.LocalMachine.DeleteSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run")
+                Registry.LocalMachine.DeleteSubKey(RunPath)
                 Try
                     settings.ckbStartup.Checked = True
                     Assert.False(settings.ckbStartup.Checked)
                     Assert.False(Saved().WinStart)
                 Finally
-                    Registry.LocalMachine.CreateSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run")
+                    Registry.LocalMachine.CreateSubKey(RunPath)
                 End Try
                 For Each box In {(settings.ckbTray, "SystemTray"), (settings.ckbTraining, "TrainingMode"), (settings.ckbUsage, "UsageReports"), (settings.ckbCrash, "CrashReports")}
                     box.Item1.Checked = Not box.Item1.Checked
