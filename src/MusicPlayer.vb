@@ -60,9 +60,9 @@ Public Class MusicPlayer
     ''' Only Play and Paused act on the player; Stopped only resets the buttons, so callers stop the
     ''' player first. Unknown modes do nothing.
     ''' </summary>
-    Private Sub GUIMode(ByRef Guimode As String)
+    Private Sub GUIMode(ByRef Mode As String)
         Try
-            Select Case Guimode
+            Select Case Mode
                 Case "Play"
                     Player.controls.play() 'play it.
                     btnPause.Enabled = True 'Enable the pause button
@@ -222,9 +222,8 @@ Public Class MusicPlayer
     End Sub
     Private Sub Player_PlayStateChange(ByVal NewState As Integer)
         Try
-            Static MusicEnded As Boolean = False ' Sets the music ended to be false. (Temp)
             Select Case NewState
-                Case 8
+                Case WMPPlayState.wmppsMediaEnded
                     ' Saved before CurrentPlaying changes so UpdatePlayer can reset the old row's
                     ' colour.
                     PreviouslyPlaying = CurrentPlaying
@@ -232,13 +231,10 @@ Public Class MusicPlayer
                     ' (4 + 1) Mod 5 = 0. With no files the Mod divides by zero and the Catch ends
                     ' the handler.
                     CurrentPlaying = (CurrentPlaying + 1) Mod MusicFiles.Count
-                    MusicEnded = False
                     Player.URL = MusicFiles(CurrentPlaying)
                     Player.controls.play()
-                    MusicEnded = True
                     UpdatePlayer()
-                Case 10
-                    'when the player is ready.
+                Case WMPPlayState.wmppsReady
                     Player.controls.play()
 
             End Select
