@@ -72,15 +72,14 @@ Public Class NewsHeadlines
             ' Without an audio device this throws, so no grammar is loaded and nothing is listened
             ' for.
             Reco.SetInputToDefaultAudioDevice()
-            Dim X As SrgsDocument 'News Headlines'
-            X = New SrgsDocument
+            Dim HeadlinesDoc As New SrgsDocument
             Dim HeadlinesRule As New SrgsRule("headlines")
             ' These phrases must equal the Select Case strings in Reco_SpeechRecognized exactly,
             ' since matching is on the result text.
             HeadlinesRule.Add(New SrgsOneOf("Read Headlines", "Stop Reading"))
-            X.Rules.Add(HeadlinesRule)
-            X.Root = HeadlinesRule
-            Reco.LoadGrammar(New Grammar(X))
+            HeadlinesDoc.Rules.Add(HeadlinesRule)
+            HeadlinesDoc.Root = HeadlinesRule
+            Reco.LoadGrammar(New Grammar(HeadlinesDoc))
             ' Single-mode recognition ends after one phrase. Reco_RecognizeCompleted restarts it.
             Reco.RecognizeAsync()
         Catch ex As Exception
